@@ -102,10 +102,10 @@ Public Class SolbeDex
         ' If the specific subkey can not be found, then create it
         If key Is Nothing Then
             key = SoftwareKey.CreateSubKey("BrariVel", RegistryKeyPermissionCheck.ReadWriteSubTree)
-            key.SetValue("id_compte_1", 0, RegistryValueKind.String)
-            key.SetValue("id_compte_2", 0, RegistryValueKind.String)
-            key.SetValue("id_user_1", 0, RegistryValueKind.String)
-            key.SetValue("id_user_2", 0, RegistryValueKind.String)
+            key.SetValue("id_compte_1", "0", RegistryValueKind.String)
+            key.SetValue("id_compte_2", "0", RegistryValueKind.String)
+            key.SetValue("id_user_1", "0", RegistryValueKind.String)
+            key.SetValue("id_user_2", "0", RegistryValueKind.String)
             key.SetValue("password_1", "", RegistryValueKind.String)
             key.SetValue("password_2", "", RegistryValueKind.String)
             key.SetValue("email_1", "", RegistryValueKind.String)
@@ -342,12 +342,12 @@ Public Class SolbeDex
         SoftwareKey = Registry.CurrentUser.OpenSubKey("Software", True)
         key = SoftwareKey.OpenSubKey("BrariVel", True)
         If init_compte = 1 Then
-            key.SetValue("id_compte_1", 1, RegistryValueKind.String)
+            key.SetValue("id_compte_1", "1", RegistryValueKind.String)
             key.SetValue("id_user_1", txt_id_user.Text, RegistryValueKind.String)
             key.SetValue("email_1", txt_email.Text, RegistryValueKind.String)
             key.SetValue("password_1", txt_password.Text, RegistryValueKind.String)
         ElseIf init_compte = 2 Then
-            key.SetValue("id_compte_2", 1, RegistryValueKind.String)
+            key.SetValue("id_compte_2", "1", RegistryValueKind.String)
             key.SetValue("id_user_2", txt_id_user.Text, RegistryValueKind.String)
             key.SetValue("email_2", txt_email.Text, RegistryValueKind.String)
             key.SetValue("password_2", txt_password.Text, RegistryValueKind.String)
