@@ -84,10 +84,12 @@ Public Class Barre
 
     Private Sub show_Diag() Handles OptionsMenuItem.Click, FirstConnectionLabel.Click
         Logger.LogBrowse("OpTion::Affichage page Diag")
+        ShowPanel(PreferencesTab)
     End Sub
 
     Private Sub AproposDeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AboutMenuItem.Click
         Logger.LogBrowse("OpTion::Affichage A propos de")
+        ShowPanel(AboutTab)
     End Sub
 
     Private Sub OnglebarcoreUpdate(ByVal sender As Object, ByVal e As EventArgs) Handles TransparencyTrackBar.Scroll
@@ -115,12 +117,14 @@ Public Class Barre
             _mailNotifier.HandleExit()
         End If
         _settingsStore.SaveSettings()
+        MainTabControl.Visible = False
 
     End Sub
 
     Private Sub revert(ByVal sender As Object, ByVal e As EventArgs) Handles CancelButton.Click
         Logger.LogBrowse("OpTion::Enregistrement des préférences")
         Opacity = _settingsStore.Opacity
+        MainTabControl.Visible = False
 
     End Sub
 
@@ -130,10 +134,19 @@ Public Class Barre
 
     Public Sub DiagnosticsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DiagnosticsMenuItem.Click
         Logger.LogBrowse("OpTion::Affichage page diag")
+        ShowPanel(DiagnosticsTab)
     End Sub
 
     Private Sub Button_Diag_out(ByVal sender As Object, ByVal e As EventArgs) Handles OkAboutButton.Click, OkDiagButton.Click
         Logger.LogBrowse("OpTion::Enregistrement des préférences")
+        MainTabControl.Visible = False
+    End Sub
+
+    Private Sub ShowPanel(ByVal tab As TabPage)
+        MainTabControl.SelectedTab = tab
+        MainTabControl.Visible = True
+        ' Focus enters the tab, as a click would, so that its Enter handler runs.
+        tab.SelectNextControl(Nothing, True, True, True, False)
     End Sub
 
 End Class
