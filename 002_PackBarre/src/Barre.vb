@@ -145,7 +145,9 @@ Public Class Barre
     Private Sub ShowPanel(ByVal tab As TabPage)
         MainTabControl.SelectedTab = tab
         MainTabControl.Visible = True
-        ' Focus enters the tab, as a click would, so that its Enter handler runs.
+        ' Focus moves to the tab control, then into the tab, as clicks would, so that the tab's Enter
+        ' handler runs on each opening.
+        MainTabControl.Focus()
         tab.SelectNextControl(Nothing, True, True, True, False)
     End Sub
 

@@ -206,10 +206,10 @@ Public Class BarreTests
     <Fact> Sub DiagnosticsAreReadAgainOnEachEntry()
         Dim f = Session()
         f.DiagnosticsMenuItem.PerformClick()
-        Raise(f.DiagnosticsTab, "OnEnter")
         Assert.Equal("Connexion au webmail : 1" & vbCrLf & "Webmail : http://127.0.0.1:8792" & vbCrLf & "Email : " & StandIn.Email, f.DiagnosticsTextBox.Text)
+        Raise(f.OkDiagButton, "OnClick")
         f._settingsStore.SetEmail("autre@example.fr")
-        Raise(f.DiagnosticsTab, "OnEnter")
+        f.DiagnosticsMenuItem.PerformClick()
         Assert.EndsWith("Email : autre@example.fr", f.DiagnosticsTextBox.Text)
     End Sub
 
