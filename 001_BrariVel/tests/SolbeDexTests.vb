@@ -217,7 +217,12 @@ Public Class SolbeDexTests
         Dim folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("n"))).FullName
         File.Copy("/bin/sleep", Path.Combine(folder, name))
         Process.Start("chmod", "+x " & Path.Combine(folder, name)).WaitForExit()
-        Return Process.Start(Path.Combine(folder, name), "60")
+        Dim started = Process.Start(Path.Combine(folder, name), "60")
+        For i = 1 To 100
+            If Process.GetProcessesByName(name).Any() Then Exit For
+            Threading.Thread.Sleep(50)
+        Next
+        Return started
     End Function
 
     <Fact> Sub RemoteControlProgramClosesTheBar()
