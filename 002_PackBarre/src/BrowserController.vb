@@ -76,7 +76,7 @@ Public Class BrowserController
         Barre.Close()
     End Sub
 
-    Private Shared Sub Waiting(ByVal shown As Boolean)
+    Friend Shared Sub Waiting(ByVal shown As Boolean)
         Barre.ConnectionLabelThree.Visible = shown
         Barre.LoadProgressBar.Visible = shown
     End Sub

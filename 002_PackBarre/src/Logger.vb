@@ -18,8 +18,7 @@ Friend Module Logger
     Public Sub CredentialsRead(ByVal firstConnection As Boolean)
         LogBrowse("ACTION:: Aucun identifiant dans le registre")
         Barre.FirstConnectionLabel.Visible = firstConnection
-        Barre.ConnectionLabelThree.Visible = Not firstConnection
-        Barre.LoadProgressBar.Visible = Not firstConnection
+        BrowserController.Waiting(Not firstConnection)
     End Sub
 
 End Module
