@@ -2,7 +2,7 @@ Imports System.IO
 Imports BrariVel.My
 
 ' Each test drives the bar the program starts (the SolbeDex default instance) on the run's own
-' registry (MONO_REGISTRY_PATH).
+' registry (HOME and MONO_REGISTRY_PATH of run-tests).
 Public Class SolbeDexTests
     Implements IDisposable
 

@@ -4,7 +4,7 @@ Imports System.Reflection
 Imports PackBarre.My
 
 ' Each test drives the bar the program starts (the Barre default instance) on the run's own
-' registry (MONO_REGISTRY_PATH), with the stand-in webmail running.
+' registry (HOME and MONO_REGISTRY_PATH of run-tests), with the stand-in webmail running.
 Public Class BarreTests
     Implements IClassFixture(Of StandIn), IDisposable
 
