@@ -114,7 +114,7 @@ Public Class SolbeDex
         Try
             id_compte_1 = key.GetValue("id_compte_1", 0)
             id_user_1 = key.GetValue("id_user_1", 0)
-            password_1 = key.GetValue("password_1", "")
+            password_1 = dechiffre_password(key.GetValue("password_1", ""))
             email_1 = key.GetValue("email_1", "")
         Catch ex As Exception
             id_compte_1 = 0
@@ -123,11 +123,13 @@ Public Class SolbeDex
         Try
             id_compte_2 = key.GetValue("id_compte_2", 0)
             id_user_2 = key.GetValue("id_user_2", 0)
-            password_2 = key.GetValue("password_2", "")
+            password_2 = dechiffre_password(key.GetValue("password_2", ""))
             email_2 = key.GetValue("email_2", "")
         Catch ex As Exception
             id_compte_2 = 0
         End Try
+        key.Close()
+        SoftwareKey.Close()
         'Calcul du nombre de comptes
         nb_compte = 0
         If id_compte_1 <> 0 Then nb_compte = nb_compte + 1
@@ -152,7 +154,7 @@ Public Class SolbeDex
             id_user = id_user_1
             password = password_1
             email = email_1
-            url_ec = String.Concat("http://www.toolbar-login.example/barre_v5/v4_1_login.php?id=", id_user, "&password=", password, "&direct=1" & "&ver=5.2&email=", email)
+            url_ec = String.Concat("http://www.toolbar-login.example/barre_v5/v4_1_login.php?id=", id_user, "&password=", System.Net.WebUtility.UrlEncode(password), "&direct=1" & "&ver=5.2&email=", System.Net.WebUtility.UrlEncode(email))
             Timer.Start()
             Me.WebBrowser1.Navigate(url_ec)
             Me.WebBrowser1.Visible = True
@@ -230,7 +232,7 @@ Public Class SolbeDex
             email = email_2
         End If
         Me.lbl_id.Text = id_user
-        url_ec = String.Concat("http://www.toolbar-login.example/barre_v5/v4_1_login.php?id=", id_user, "&password=", password, "&direct=1" & "&ver=5.2&email=", email)
+        url_ec = String.Concat("http://www.toolbar-login.example/barre_v5/v4_1_login.php?id=", id_user, "&password=", System.Net.WebUtility.UrlEncode(password), "&direct=1" & "&ver=5.2&email=", System.Net.WebUtility.UrlEncode(email))
         Timer.Start()
         Me.WebBrowser1.Navigate(url_ec)
         Me.gb_barre.Visible = False
@@ -293,11 +295,13 @@ Public Class SolbeDex
         Try
             id_compte_2 = key.GetValue("id_compte_2", 0)
             id_user_2 = key.GetValue("id_user_2", 0)
-            password_2 = key.GetValue("password_2", "")
+            password_2 = dechiffre_password(key.GetValue("password_2", ""))
             email_2 = key.GetValue("email_2", "")
         Catch ex As Exception
             id_compte_2 = 0
         End Try
+        key.Close()
+        SoftwareKey.Close()
         txt_id_user.Text = id_user_2
         txt_password.Text = password_2
         txt_email.Text = email_2
@@ -318,11 +322,13 @@ Public Class SolbeDex
         Try
             id_compte_1 = key.GetValue("id_compte_1", 0)
             id_user_1 = key.GetValue("id_user_1", 0)
-            password_1 = key.GetValue("password_1", "")
+            password_1 = dechiffre_password(key.GetValue("password_1", ""))
             email_1 = key.GetValue("email_1", "")
         Catch ex As Exception
             id_compte_1 = 0
         End Try
+        key.Close()
+        SoftwareKey.Close()
         txt_id_user.Text = id_user_1
         txt_password.Text = password_1
         txt_email.Text = email_1
@@ -345,13 +351,15 @@ Public Class SolbeDex
             key.SetValue("id_compte_1", "1", RegistryValueKind.String)
             key.SetValue("id_user_1", txt_id_user.Text, RegistryValueKind.String)
             key.SetValue("email_1", txt_email.Text, RegistryValueKind.String)
-            key.SetValue("password_1", txt_password.Text, RegistryValueKind.String)
+            key.SetValue("password_1", chiffre_password(txt_password.Text), RegistryValueKind.String)
         ElseIf init_compte = 2 Then
             key.SetValue("id_compte_2", "1", RegistryValueKind.String)
             key.SetValue("id_user_2", txt_id_user.Text, RegistryValueKind.String)
             key.SetValue("email_2", txt_email.Text, RegistryValueKind.String)
-            key.SetValue("password_2", txt_password.Text, RegistryValueKind.String)
+            key.SetValue("password_2", chiffre_password(txt_password.Text), RegistryValueKind.String)
         End If
+        key.Close()
+        SoftwareKey.Close()
         MsgBox("Les informations ont été enregistrée. Cliquez sur 'R' pour continuer")
     End Sub
 
@@ -387,7 +395,7 @@ Public Class SolbeDex
         Try
             id_compte_1 = key.GetValue("id_compte_1", 0)
             id_user_1 = key.GetValue("id_user_1", 0)
-            password_1 = key.GetValue("password_1", "")
+            password_1 = dechiffre_password(key.GetValue("password_1", ""))
             email_1 = key.GetValue("email_1", "")
         Catch ex As Exception
             id_compte_1 = 0
@@ -395,11 +403,13 @@ Public Class SolbeDex
         Try
             id_compte_2 = key.GetValue("id_compte_2", 0)
             id_user_2 = key.GetValue("id_user_2", 0)
-            password_2 = key.GetValue("password_2", "")
+            password_2 = dechiffre_password(key.GetValue("password_2", ""))
             email_2 = key.GetValue("email_2", "")
         Catch ex As Exception
             id_compte_2 = 0
         End Try
+        key.Close()
+        SoftwareKey.Close()
         'Calcul du nombre de comptes
         If id_compte_1 <> 0 Then nb_compte = nb_compte + 1
         If id_compte_2 <> 0 Then nb_compte = nb_compte + 1
@@ -410,7 +420,7 @@ Public Class SolbeDex
             id_user = id_user_1
             password = password_1
             email = email_1
-            url_ec = String.Concat("http://www.toolbar-login.example/barre_v5/v4_1_login.php?id=", id_user, "&password=", password, "&direct=1" & "&ver=5.2&email=", email)
+            url_ec = String.Concat("http://www.toolbar-login.example/barre_v5/v4_1_login.php?id=", id_user, "&password=", System.Net.WebUtility.UrlEncode(password), "&direct=1" & "&ver=5.2&email=", System.Net.WebUtility.UrlEncode(email))
             Timer.Start()
             Me.WebBrowser1.Navigate(url_ec)
             Me.WebBrowser1.Visible = True
@@ -425,6 +435,20 @@ Public Class SolbeDex
 
     End Sub
 
+    'Le mot de passe est enregistré chiffré pour l'utilisateur Windows (DPAPI)
+    Private Function chiffre_password(ByVal password As String) As String
+        Return Convert.ToBase64String(ProtectedData.Protect(Encoding.UTF8.GetBytes(password), Nothing, DataProtectionScope.CurrentUser))
+    End Function
+
+    'Un mot de passe enregistré en clair (avant le chiffrement) est rendu tel quel
+    Private Function dechiffre_password(ByVal valeur As String) As String
+        Try
+            Return Encoding.UTF8.GetString(ProtectedData.Unprotect(Convert.FromBase64String(valeur), Nothing, DataProtectionScope.CurrentUser))
+        Catch ex As Exception
+            Return valeur
+        End Try
+    End Function
+
     Private Function getDefaultBrowser() As String
 
         Dim br As String
@@ -435,6 +459,7 @@ Public Class SolbeDex
         'Récupération du navigateur par defaut
         regKey = Registry.ClassesRoot.OpenSubKey("HTTP\shell\open\command", False)
         br = LCase(Replace(regKey.GetValue(""), Chr(34), ""))
+        regKey.Close()
 
         If Not br.EndsWith("exe") Then
             br = br.Substring(0, br.LastIndexOf(".exe") + 4)

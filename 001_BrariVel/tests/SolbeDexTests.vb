@@ -74,7 +74,13 @@ Public Class SolbeDexTests
         Assert.Contains("annulées", Answer(Sub() Raise(f.bt_annuler, "OnClick")))
         Assert.Equal("", Saved("email_1"))
         Assert.Contains("enregistrée", Answer(Sub() Raise(f.bt_valider, "OnClick")))
-        Assert.Equal({"1", "42", "moi@example.fr", "secret"}, {Saved("id_compte_1"), Saved("id_user_1"), Saved("email_1"), Saved("password_1")})
+        Assert.Equal({"1", "42", "moi@example.fr"}, {Saved("id_compte_1"), Saved("id_user_1"), Saved("email_1")})
+        ' The password is kept ciphered, and comes back as typed.
+        Assert.DoesNotContain("secret", Saved("password_1"))
+        Raise(f.btReload, "OnClick")
+        Raise(f.btParam, "OnClick")
+        Raise(f.bt_upd_1, "OnClick")
+        Assert.Equal("secret", f.txt_password.Text)
     End Sub
 
     <Fact> Sub SettingsOfferWhatTheAccountCountAllows()
