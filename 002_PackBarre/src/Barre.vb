@@ -58,7 +58,7 @@ Public Class Barre
     End Sub
 
     Private Sub LaunchMailbox(ByVal sender As Object, ByVal e As EventArgs) Handles MyAccountMenuItem.Click
-        System.Diagnostics.Process.Start("https://webmail.1und1.fr/loginmap?email=" & SettingsAccess.GetSettings().Email & "&hash_pwd=" & SettingsAccess.GetSettings().HashedPassword)
+        System.Diagnostics.Process.Start("https://webmail.1und1.fr/loginmap?email=" & System.Net.WebUtility.UrlEncode(SettingsAccess.GetSettings().Email) & "&hash_pwd=" & SettingsAccess.GetSettings().HashedPassword)
     End Sub
 
     Private Sub OpenForum(ByVal sender As Object, ByVal e As EventArgs) Handles ForumMenuItem.Click
@@ -72,7 +72,7 @@ Public Class Barre
     Private Sub open_1und1(ByVal sender As Object, ByVal e As EventArgs) Handles NewMailPictureBox.Click
         NewMailPictureBox.Visible = False
         LastNewMail = execTime
-        System.Diagnostics.Process.Start("https://webmail.1und1.fr/loginmap?email=" & SettingsAccess.GetSettings().Email & "&hash_pwd=" & SettingsAccess.GetSettings().HashedPassword)
+        System.Diagnostics.Process.Start("https://webmail.1und1.fr/loginmap?email=" & System.Net.WebUtility.UrlEncode(SettingsAccess.GetSettings().Email) & "&hash_pwd=" & SettingsAccess.GetSettings().HashedPassword)
     End Sub
 
     ''' <summary>

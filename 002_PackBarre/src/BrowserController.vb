@@ -39,7 +39,7 @@ Public Class BrowserController
 
     Public Sub RefreshBrowser()
         If _loginDue Then
-            _address = ConnectionChecker.Webmail() & "/loginmap?email=" & SettingsAccess.GetSettings().Email & "&hash_pwd=" & SettingsAccess.GetSettings().HashedPassword
+            _address = ConnectionChecker.Webmail() & "/loginmap?email=" & WebUtility.UrlEncode(SettingsAccess.GetSettings().Email) & "&hash_pwd=" & SettingsAccess.GetSettings().HashedPassword
             ExecutionTime = Barre.execTime
             _loginDue = False
             Logger.LogBrowse("ACTION:: Connexion au webmail")
