@@ -137,7 +137,7 @@ Partial Class Barre
         '
         Me.ClosePictureBox.BackColor = System.Drawing.Color.Transparent
         Me.ClosePictureBox.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.ClosePictureBox.Image = Resources2.GetSecondaryBitmap()
+        Me.ClosePictureBox.Image = My.Resources.Resources.Close
         Me.ClosePictureBox.Location = New System.Drawing.Point(534, 1)
         Me.ClosePictureBox.Name = "ClosePictureBox"
         Me.ClosePictureBox.Size = New System.Drawing.Size(8, 8)
@@ -177,7 +177,7 @@ Partial Class Barre
         'TrayContextMenu
         '
         Me.TrayContextMenu.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(160, Byte), Integer))
-        Me.TrayContextMenu.BackgroundImage = Resources2.GetPrimaryBitmap()
+        Me.TrayContextMenu.BackgroundImage = My.Resources.Resources.Menu
         Me.TrayContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OptionsMenuItem, Me.FirstSeparator, Me.MyAccountMenuItem, Me.ForumMenuItem, Me.HelpMenuItem, Me.ThirdSeparator, Me.CloseMenuItem, Me.SecondSeparator, Me.DiagnosticsMenuItem, Me.AboutMenuItem})
         Me.TrayContextMenu.Name = "TrayContextMenu"
         Me.TrayContextMenu.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
@@ -272,7 +272,7 @@ Partial Class Barre
         '
         Me.NewMailPictureBox.BackColor = System.Drawing.Color.Transparent
         Me.NewMailPictureBox.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.NewMailPictureBox.Image = Resources2.GetSeventhBitmap()
+        Me.NewMailPictureBox.Image = My.Resources.Resources.NewMail
         Me.NewMailPictureBox.Location = New System.Drawing.Point(56, 53)
         Me.NewMailPictureBox.Name = "NewMailPictureBox"
         Me.NewMailPictureBox.Size = New System.Drawing.Size(13, 9)
@@ -604,8 +604,8 @@ Partial Class Barre
         '
         'AboutPictureBox
         '
-        Me.AboutPictureBox.BackgroundImage = Resources2.GetSixthBitmap()
-        Me.AboutPictureBox.InitialImage = Resources2.GetSixthBitmap()
+        Me.AboutPictureBox.BackgroundImage = My.Resources.Resources.About
+        Me.AboutPictureBox.InitialImage = My.Resources.Resources.About
         Me.AboutPictureBox.Location = New System.Drawing.Point(155, 18)
         Me.AboutPictureBox.Name = "AboutPictureBox"
         Me.AboutPictureBox.Size = New System.Drawing.Size(227, 61)
@@ -638,7 +638,7 @@ Partial Class Barre
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.BackgroundImage = Resources2.GetFifthBitmap()
+        Me.BackgroundImage = My.Resources.Resources.Background
         Me.ClientSize = New System.Drawing.Size(543, 268)
         Me.ContextMenuStrip = Me.TrayContextMenu
         Me.Controls.Add(Me.FirstConnectionLabel)
