@@ -9,7 +9,7 @@ Public Class Barre
 
     Friend _mailNotifier As New BrowserController
     Friend _settingsStore As New UserSettings
-    Friend _heartbeat As New WindowDragHandler
+    Friend _dragHandler As New WindowDragHandler
     Public execTime As Integer = 0
     ''' <summary>
     ''' Starts at -2, below any tick count, since execTime starts at 0 and only rises. Clicking the
@@ -24,9 +24,9 @@ Public Class Barre
         _mailNotifier.InitializeBrowser()
         _settingsStore.LoadSettings()
         _settingsStore.ApplySettings()
-        _heartbeat.HookMouseEvents()
+        _dragHandler.HookMouseEvents()
 
-        If CBool(_settingsStore.IsEmailEmpty()) Then
+        If _settingsStore.IsEmailEmpty() Then
             Logger.CredentialsRead(True)
         Else
             'OK tout va bien on continue
@@ -35,7 +35,7 @@ Public Class Barre
 
     End Sub
 
-    Private Sub Timer_barre_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles RefreshTimer.Tick
+    Private Sub RefreshTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles RefreshTimer.Tick
         ' HandleExit runs only when Status returns 0 on a tick whose count is a multiple of 3. At
         ' the 45000 ms interval that is at most once every 135 s. Return skips the increment, so
         ' while Status stays 0 the count does not move and every later tick exits here too.
@@ -65,7 +65,7 @@ Public Class Barre
         System.Diagnostics.Process.Start("http://forum.example")
     End Sub
 
-    Private Sub Aid(ByVal sender As Object, ByVal e As EventArgs) Handles HelpMenuItem.Click
+    Private Sub OpenHelp(ByVal sender As Object, ByVal e As EventArgs) Handles HelpMenuItem.Click
         System.Diagnostics.Process.Start("http://forum.example/ipb/si-aide-f13/")
     End Sub
 
@@ -78,21 +78,21 @@ Public Class Barre
     ''' <summary>
     ''' The diagnostics are read again each time the tab is entered.
     ''' </summary>
-    Sub Barre_Diag_Out() Handles DiagnosticsTab.Enter
-        DiagnosticsTextBox.Text = CStr(ConnectionChecker.GetDiagnostics())
+    Sub DiagnosticsTab_Enter() Handles DiagnosticsTab.Enter
+        DiagnosticsTextBox.Text = ConnectionChecker.GetDiagnostics()
     End Sub
 
-    Private Sub show_Diag() Handles OptionsMenuItem.Click, FirstConnectionLabel.Click
+    Private Sub ShowPreferences() Handles OptionsMenuItem.Click, FirstConnectionLabel.Click
         Logger.LogBrowse("OpTion::Affichage page Diag")
         ShowPanel(PreferencesTab)
     End Sub
 
-    Private Sub AproposDeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AboutMenuItem.Click
+    Private Sub AboutMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AboutMenuItem.Click
         Logger.LogBrowse("OpTion::Affichage A propos de")
         ShowPanel(AboutTab)
     End Sub
 
-    Private Sub OnglebarcoreUpdate(ByVal sender As Object, ByVal e As EventArgs) Handles TransparencyTrackBar.Scroll
+    Private Sub TransparencyTrackBar_Scroll(ByVal sender As Object, ByVal e As EventArgs) Handles TransparencyTrackBar.Scroll
         ' The track bar runs from 70 to 100, so Opacity stays between 0.70 and 1.00. For example,
         ' 85 gives 0.85.
         Opacity = TransparencyTrackBar.Value / 100
@@ -128,16 +128,16 @@ Public Class Barre
 
     End Sub
 
-    Private Sub LinkLabel3_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles PackBarreLinkLabel.LinkClicked
+    Private Sub PackBarreLinkLabel_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles PackBarreLinkLabel.LinkClicked
         System.Diagnostics.Process.Start("http://www.packbarre.example/rub-conf-i106.html")
     End Sub
 
-    Public Sub DiagnosticsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DiagnosticsMenuItem.Click
+    Public Sub DiagnosticsMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DiagnosticsMenuItem.Click
         Logger.LogBrowse("OpTion::Affichage page diag")
         ShowPanel(DiagnosticsTab)
     End Sub
 
-    Private Sub Button_Diag_out(ByVal sender As Object, ByVal e As EventArgs) Handles OkAboutButton.Click, OkDiagButton.Click
+    Private Sub ClosePanel(ByVal sender As Object, ByVal e As EventArgs) Handles OkAboutButton.Click, OkDiagButton.Click
         Logger.LogBrowse("OpTion::Enregistrement des préférences")
         MainTabControl.Visible = False
     End Sub

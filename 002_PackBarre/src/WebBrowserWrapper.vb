@@ -88,8 +88,8 @@ Partial Friend Module WebBrowserWrapper
         Public Event BeforeNavigate2 As BeforeNavigateHandler
         Public Event NewWindow3 As NewWindowHandler
 
-        Public Overloads Sub OnBeforeNavigate2(ByVal uRL As String, ByVal targetFrameName As String, ByVal PostData As Byte(), ByVal Headers As String, ByRef Cancel As Boolean)
-            Dim e As New BeforeNavigateEventArgs(uRL, targetFrameName, PostData, Headers)
+        Public Overloads Sub OnBeforeNavigate2(ByVal url As String, ByVal targetFrameName As String, ByVal PostData As Byte(), ByVal Headers As String, ByRef Cancel As Boolean)
+            Dim e As New BeforeNavigateEventArgs(url, targetFrameName, PostData, Headers)
             RaiseEvent BeforeNavigate2(Me, e)
             ' Cancel starts False, so the action goes ahead unless a handler sets it. With several
             ' handlers, the last one to set it decides.
