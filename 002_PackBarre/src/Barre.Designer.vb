@@ -29,7 +29,7 @@ Partial Class Barre
         Me.ContentPanel = New System.Windows.Forms.ToolStripContentPanel
         Me.ClosePictureBox = New System.Windows.Forms.PictureBox
         Me.ProgressPictureBox = New System.Windows.Forms.PictureBox
-        Me.PercentLabel = New System.Windows.Forms.Label
+        Me.ErrorLabel = New System.Windows.Forms.Label
         Me.TrayContextMenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.OptionsMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.FirstSeparator = New System.Windows.Forms.ToolStripSeparator
@@ -45,12 +45,12 @@ Partial Class Barre
         Me.NewsWebBrowser = New System.Windows.Forms.WebBrowser
         Me.NewMailPictureBox = New System.Windows.Forms.PictureBox
         Me.LoadProgressBar = New System.Windows.Forms.ProgressBar
-        Me.ConnectionLabelThree = New System.Windows.Forms.Label
+        Me.WaitingLabel = New System.Windows.Forms.Label
         Me.ConnectionLabelOne = New System.Windows.Forms.Label
         Me.ConnectionLabelTwo = New System.Windows.Forms.Label
         Me.IdGroupBox = New System.Windows.Forms.GroupBox
-        Me.EmailLabel = New System.Windows.Forms.Label
         Me.PasswordLabel = New System.Windows.Forms.Label
+        Me.EmailLabel = New System.Windows.Forms.Label
         Me.PasswordTextBox = New System.Windows.Forms.TextBox
         Me.EmailTextBox = New System.Windows.Forms.TextBox
         Me.MainTabControl = New System.Windows.Forms.TabControl
@@ -68,11 +68,11 @@ Partial Class Barre
         Me.TransparencyTitleLabel = New System.Windows.Forms.Label
         Me.DiagnosticsTab = New System.Windows.Forms.TabPage
         Me.OkDiagButton = New System.Windows.Forms.Button
-        Me.StatusLabel = New System.Windows.Forms.Label
+        Me.VersionLabel = New System.Windows.Forms.Label
         Me.DiagnosticsTextBox = New System.Windows.Forms.RichTextBox
         Me.AboutTab = New System.Windows.Forms.TabPage
         Me.PackBarreLinkLabel = New System.Windows.Forms.LinkLabel
-        Me.DiagnosticsLabel = New System.Windows.Forms.Label
+        Me.CopyrightLabel = New System.Windows.Forms.Label
         Me.AboutPictureBox = New System.Windows.Forms.PictureBox
         Me.OkAboutButton = New System.Windows.Forms.Button
         Me.FirstConnectionLabel = New System.Windows.Forms.Label
@@ -157,22 +157,22 @@ Partial Class Barre
         Me.ProgressPictureBox.Tag = ""
         Me.ProgressPictureBox.Visible = False
         '
-        'PercentLabel
+        'ErrorLabel
         '
-        Me.PercentLabel.AutoEllipsis = True
-        Me.PercentLabel.BackColor = System.Drawing.Color.Transparent
-        Me.PercentLabel.Font = New System.Drawing.Font("Tahoma", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.PercentLabel.ForeColor = System.Drawing.Color.DarkRed
-        Me.PercentLabel.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.PercentLabel.Location = New System.Drawing.Point(1, 52)
-        Me.PercentLabel.Margin = New System.Windows.Forms.Padding(0)
-        Me.PercentLabel.Name = "PercentLabel"
-        Me.PercentLabel.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.PercentLabel.Size = New System.Drawing.Size(68, 13)
-        Me.PercentLabel.TabIndex = 3
-        Me.PercentLabel.Text = "Erreur"
-        Me.PercentLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.PercentLabel.Visible = False
+        Me.ErrorLabel.AutoEllipsis = True
+        Me.ErrorLabel.BackColor = System.Drawing.Color.Transparent
+        Me.ErrorLabel.Font = New System.Drawing.Font("Tahoma", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ErrorLabel.ForeColor = System.Drawing.Color.DarkRed
+        Me.ErrorLabel.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.ErrorLabel.Location = New System.Drawing.Point(1, 52)
+        Me.ErrorLabel.Margin = New System.Windows.Forms.Padding(0)
+        Me.ErrorLabel.Name = "ErrorLabel"
+        Me.ErrorLabel.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.ErrorLabel.Size = New System.Drawing.Size(68, 13)
+        Me.ErrorLabel.TabIndex = 3
+        Me.ErrorLabel.Text = "Erreur"
+        Me.ErrorLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.ErrorLabel.Visible = False
         '
         'TrayContextMenu
         '
@@ -293,17 +293,17 @@ Partial Class Barre
         Me.LoadProgressBar.TabIndex = 16
         Me.LoadProgressBar.UseWaitCursor = True
         '
-        'ConnectionLabelThree
+        'WaitingLabel
         '
-        Me.ConnectionLabelThree.AutoSize = True
-        Me.ConnectionLabelThree.BackColor = System.Drawing.Color.Transparent
-        Me.ConnectionLabelThree.Font = New System.Drawing.Font("Verdana", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ConnectionLabelThree.ForeColor = System.Drawing.Color.DarkRed
-        Me.ConnectionLabelThree.Location = New System.Drawing.Point(244, 15)
-        Me.ConnectionLabelThree.Name = "ConnectionLabelThree"
-        Me.ConnectionLabelThree.Size = New System.Drawing.Size(112, 18)
-        Me.ConnectionLabelThree.TabIndex = 17
-        Me.ConnectionLabelThree.Text = "Veuillez patienter"
+        Me.WaitingLabel.AutoSize = True
+        Me.WaitingLabel.BackColor = System.Drawing.Color.Transparent
+        Me.WaitingLabel.Font = New System.Drawing.Font("Verdana", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.WaitingLabel.ForeColor = System.Drawing.Color.DarkRed
+        Me.WaitingLabel.Location = New System.Drawing.Point(244, 15)
+        Me.WaitingLabel.Name = "WaitingLabel"
+        Me.WaitingLabel.Size = New System.Drawing.Size(112, 18)
+        Me.WaitingLabel.TabIndex = 17
+        Me.WaitingLabel.Text = "Veuillez patienter"
         '
         'ConnectionLabelOne
         '
@@ -334,8 +334,8 @@ Partial Class Barre
         'IdGroupBox
         '
         Me.IdGroupBox.BackColor = System.Drawing.Color.Transparent
-        Me.IdGroupBox.Controls.Add(Me.EmailLabel)
         Me.IdGroupBox.Controls.Add(Me.PasswordLabel)
+        Me.IdGroupBox.Controls.Add(Me.EmailLabel)
         Me.IdGroupBox.Controls.Add(Me.PasswordTextBox)
         Me.IdGroupBox.Controls.Add(Me.EmailTextBox)
         Me.IdGroupBox.Location = New System.Drawing.Point(6, 6)
@@ -345,23 +345,23 @@ Partial Class Barre
         Me.IdGroupBox.TabStop = False
         Me.IdGroupBox.Text = "Identifiants de connexion au webmail"
         '
-        'EmailLabel
-        '
-        Me.EmailLabel.AutoSize = True
-        Me.EmailLabel.Location = New System.Drawing.Point(250, 26)
-        Me.EmailLabel.Name = "EmailLabel"
-        Me.EmailLabel.Size = New System.Drawing.Size(71, 13)
-        Me.EmailLabel.TabIndex = 3
-        Me.EmailLabel.Text = "mot de passe"
-        '
         'PasswordLabel
         '
         Me.PasswordLabel.AutoSize = True
-        Me.PasswordLabel.Location = New System.Drawing.Point(9, 26)
+        Me.PasswordLabel.Location = New System.Drawing.Point(250, 26)
         Me.PasswordLabel.Name = "PasswordLabel"
-        Me.PasswordLabel.Size = New System.Drawing.Size(32, 13)
-        Me.PasswordLabel.TabIndex = 2
-        Me.PasswordLabel.Text = "email"
+        Me.PasswordLabel.Size = New System.Drawing.Size(71, 13)
+        Me.PasswordLabel.TabIndex = 3
+        Me.PasswordLabel.Text = "mot de passe"
+        '
+        'EmailLabel
+        '
+        Me.EmailLabel.AutoSize = True
+        Me.EmailLabel.Location = New System.Drawing.Point(9, 26)
+        Me.EmailLabel.Name = "EmailLabel"
+        Me.EmailLabel.Size = New System.Drawing.Size(32, 13)
+        Me.EmailLabel.TabIndex = 2
+        Me.EmailLabel.Text = "email"
         '
         'PasswordTextBox
         '
@@ -527,7 +527,7 @@ Partial Class Barre
         'DiagnosticsTab
         '
         Me.DiagnosticsTab.Controls.Add(Me.OkDiagButton)
-        Me.DiagnosticsTab.Controls.Add(Me.StatusLabel)
+        Me.DiagnosticsTab.Controls.Add(Me.VersionLabel)
         Me.DiagnosticsTab.Controls.Add(Me.DiagnosticsTextBox)
         Me.DiagnosticsTab.Location = New System.Drawing.Point(4, 22)
         Me.DiagnosticsTab.Name = "DiagnosticsTab"
@@ -545,14 +545,14 @@ Partial Class Barre
         Me.OkDiagButton.TabIndex = 14
         Me.OkDiagButton.Text = "OK"
         '
-        'StatusLabel
+        'VersionLabel
         '
-        Me.StatusLabel.AutoSize = True
-        Me.StatusLabel.Location = New System.Drawing.Point(120, 14)
-        Me.StatusLabel.Name = "StatusLabel"
-        Me.StatusLabel.Size = New System.Drawing.Size(299, 13)
-        Me.StatusLabel.TabIndex = 13
-        Me.StatusLabel.Text = "Pack'Voitures - Swap Procedure v4.0.4.4"
+        Me.VersionLabel.AutoSize = True
+        Me.VersionLabel.Location = New System.Drawing.Point(120, 14)
+        Me.VersionLabel.Name = "VersionLabel"
+        Me.VersionLabel.Size = New System.Drawing.Size(299, 13)
+        Me.VersionLabel.TabIndex = 13
+        Me.VersionLabel.Text = "Pack'Voitures - Swap Procedure v4.0.4.4"
         '
         'DiagnosticsTextBox
         '
@@ -568,7 +568,7 @@ Partial Class Barre
         'AboutTab
         '
         Me.AboutTab.Controls.Add(Me.PackBarreLinkLabel)
-        Me.AboutTab.Controls.Add(Me.DiagnosticsLabel)
+        Me.AboutTab.Controls.Add(Me.CopyrightLabel)
         Me.AboutTab.Controls.Add(Me.AboutPictureBox)
         Me.AboutTab.Controls.Add(Me.OkAboutButton)
         Me.AboutTab.Location = New System.Drawing.Point(4, 22)
@@ -592,15 +592,15 @@ Partial Class Barre
         Me.PackBarreLinkLabel.Text = "Confidentialité et Utilisation"
         Me.PackBarreLinkLabel.VisitedLinkColor = System.Drawing.Color.Black
         '
-        'DiagnosticsLabel
+        'CopyrightLabel
         '
-        Me.DiagnosticsLabel.AutoSize = True
-        Me.DiagnosticsLabel.Location = New System.Drawing.Point(179, 82)
-        Me.DiagnosticsLabel.Name = "DiagnosticsLabel"
-        Me.DiagnosticsLabel.Size = New System.Drawing.Size(170, 26)
-        Me.DiagnosticsLabel.TabIndex = 14
-        Me.DiagnosticsLabel.Text = "Copyright ©2012 Studio Exemple" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Tous droits réservés"
-        Me.DiagnosticsLabel.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.CopyrightLabel.AutoSize = True
+        Me.CopyrightLabel.Location = New System.Drawing.Point(179, 82)
+        Me.CopyrightLabel.Name = "CopyrightLabel"
+        Me.CopyrightLabel.Size = New System.Drawing.Size(170, 26)
+        Me.CopyrightLabel.TabIndex = 14
+        Me.CopyrightLabel.Text = "Copyright ©2012 Studio Exemple" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Tous droits réservés"
+        Me.CopyrightLabel.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'AboutPictureBox
         '
@@ -648,8 +648,8 @@ Partial Class Barre
         Me.Controls.Add(Me.LoadIconPictureBox)
         Me.Controls.Add(Me.MainTabControl)
         Me.Controls.Add(Me.NewMailPictureBox)
-        Me.Controls.Add(Me.ConnectionLabelThree)
-        Me.Controls.Add(Me.PercentLabel)
+        Me.Controls.Add(Me.WaitingLabel)
+        Me.Controls.Add(Me.ErrorLabel)
         Me.Controls.Add(Me.ProgressPictureBox)
         Me.Controls.Add(Me.ClosePictureBox)
         Me.Controls.Add(Me.NewsWebBrowser)
@@ -697,7 +697,7 @@ Partial Class Barre
     Friend WithEvents ContentPanel As System.Windows.Forms.ToolStripContentPanel
     Friend WithEvents ClosePictureBox As System.Windows.Forms.PictureBox
     Friend WithEvents ProgressPictureBox As System.Windows.Forms.PictureBox
-    Friend WithEvents PercentLabel As System.Windows.Forms.Label
+    Friend WithEvents ErrorLabel As System.Windows.Forms.Label
     Friend WithEvents TrayContextMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents CloseMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OptionsMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -709,7 +709,7 @@ Partial Class Barre
     Friend WithEvents NewMailPictureBox As System.Windows.Forms.PictureBox
     Friend WithEvents MyAccountMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LoadProgressBar As System.Windows.Forms.ProgressBar
-    Friend WithEvents ConnectionLabelThree As System.Windows.Forms.Label
+    Friend WithEvents WaitingLabel As System.Windows.Forms.Label
     Friend WithEvents ForumMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ConnectionLabelOne As System.Windows.Forms.Label
     Friend WithEvents ConnectionLabelTwo As System.Windows.Forms.Label
@@ -717,8 +717,8 @@ Partial Class Barre
     Friend WithEvents SecondSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents AboutMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents IdGroupBox As System.Windows.Forms.GroupBox
-    Friend WithEvents EmailLabel As System.Windows.Forms.Label
     Friend WithEvents PasswordLabel As System.Windows.Forms.Label
+    Friend WithEvents EmailLabel As System.Windows.Forms.Label
     Friend WithEvents PasswordTextBox As System.Windows.Forms.TextBox
     Friend WithEvents EmailTextBox As System.Windows.Forms.TextBox
     Friend WithEvents MainTabControl As System.Windows.Forms.TabControl
@@ -739,10 +739,10 @@ Partial Class Barre
     Friend WithEvents AboutPictureBox As System.Windows.Forms.PictureBox
     Friend WithEvents DiagnosticsTab As System.Windows.Forms.TabPage
     Friend WithEvents DiagnosticsTextBox As System.Windows.Forms.RichTextBox
-    Friend WithEvents DiagnosticsLabel As System.Windows.Forms.Label
+    Friend WithEvents CopyrightLabel As System.Windows.Forms.Label
     Friend WithEvents PackBarreLinkLabel As System.Windows.Forms.LinkLabel
     Friend WithEvents DiagnosticsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents StatusLabel As System.Windows.Forms.Label
+    Friend WithEvents VersionLabel As System.Windows.Forms.Label
     Friend WithEvents OkDiagButton As System.Windows.Forms.Button
     Friend WithEvents FirstConnectionLabel As System.Windows.Forms.Label
 

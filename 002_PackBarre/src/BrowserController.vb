@@ -62,7 +62,7 @@ Public Class BrowserController
         If _document Is Nothing Then Return
         Dim unread = Regex.Match(_document, "<span id=""unread"">(\d+)</span>")
         Waiting(False)
-        Barre.PercentLabel.Visible = Not unread.Success
+        Barre.ErrorLabel.Visible = Not unread.Success
         Barre.NewsWebBrowser.Visible = unread.Success
         If Not unread.Success OrElse CInt(unread.Groups(1).Value) = 0 Then
             Barre.NewMailPictureBox.Visible = False
@@ -77,7 +77,7 @@ Public Class BrowserController
     End Sub
 
     Friend Shared Sub Waiting(ByVal shown As Boolean)
-        Barre.ConnectionLabelThree.Visible = shown
+        Barre.WaitingLabel.Visible = shown
         Barre.LoadProgressBar.Visible = shown
     End Sub
 

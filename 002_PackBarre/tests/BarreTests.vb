@@ -65,7 +65,7 @@ Public Class BarreTests
         Assert.Equal("90Mode", f.TransparencyValueLabel.Text)
         Assert.Equal(StandIn.Email, f.EmailTextBox.Text)
         Assert.False(f.FirstConnectionLabel.Visible)
-        Assert.True(f.ConnectionLabelThree.Visible)
+        Assert.True(f.WaitingLabel.Visible)
     End Sub
 
     <Fact> Sub StartWithoutEmailLeadsToThePreferences()
@@ -74,7 +74,7 @@ Public Class BarreTests
         Assert.False(f.LoadProgressBar.Visible)
         Assert.Equal(0.85, f.Opacity, 2)
         Tick(f, 2)
-        Assert.False(f.NewMailPictureBox.Visible Or f.PercentLabel.Visible)
+        Assert.False(f.NewMailPictureBox.Visible Or f.ErrorLabel.Visible)
         Raise(f.FirstConnectionLabel, "OnClick")
         Assert.True(f.MainTabControl.Visible)
         Assert.Same(f.PreferencesTab, f.MainTabControl.SelectedTab)
@@ -88,14 +88,14 @@ Public Class BarreTests
         Assert.False(f.NewMailPictureBox.Visible)
         Tick(f)
         Assert.True(f.NewMailPictureBox.Visible)
-        Assert.False(f.PercentLabel.Visible Or f.ConnectionLabelThree.Visible Or f.LoadProgressBar.Visible)
+        Assert.False(f.ErrorLabel.Visible Or f.WaitingLabel.Visible Or f.LoadProgressBar.Visible)
     End Sub
 
     <Fact> Sub RefusedLoginShowsTheErrorState()
         Save(StandIn.Email, "0123456789abcdef0123456789abcdef", 85)
         Dim f = Bar()
         Tick(f, 2)
-        Assert.True(f.PercentLabel.Visible)
+        Assert.True(f.ErrorLabel.Visible)
         Assert.False(f.NewMailPictureBox.Visible)
     End Sub
 
@@ -104,10 +104,10 @@ Public Class BarreTests
         _webmail.Stop()
         Try
             Tick(f)
-            Assert.False(f.ConnectionLabelThree.Visible)
+            Assert.False(f.WaitingLabel.Visible)
             Tick(f)
             Assert.Equal("ACTION:: Sortie de la session webmail", LastLog().Substring(20))
-            Assert.True(f.ConnectionLabelThree.Visible)
+            Assert.True(f.WaitingLabel.Visible)
             Tick(f, 2)
             Assert.Equal(3, f.execTime)
         Finally
@@ -115,7 +115,7 @@ Public Class BarreTests
         End Try
         Tick(f)
         Assert.Equal(3, f._mailNotifier.ExecutionTime)
-        Assert.True(f.ConnectionLabelThree.Visible)
+        Assert.True(f.WaitingLabel.Visible)
         Tick(f)
         Assert.True(f.NewMailPictureBox.Visible)
     End Sub
@@ -171,7 +171,7 @@ Public Class BarreTests
         Raise(f.TransparencyTrackBar, "OnScroll")
         Raise(f.OkButton, "OnClick")
         Assert.Equal({"autre@example.fr", StandIn.Hash, "73"}, {Saved("Email"), Saved("HashedPassword"), Saved("Opacity")})
-        Assert.True(f.ConnectionLabelThree.Visible)
+        Assert.True(f.WaitingLabel.Visible)
         Assert.Equal("autre@example.fr", PackBarre.SettingsAccess.GetSettings().Email)
         f.TransparencyTrackBar.Value = 95
         Raise(f.TransparencyTrackBar, "OnScroll")
@@ -184,7 +184,7 @@ Public Class BarreTests
     <Fact> Sub OkKeepsTheSessionWhenNoCredentialChanged()
         Dim f = Session()
         Raise(f.OkButton, "OnClick")
-        Assert.False(f.ConnectionLabelThree.Visible)
+        Assert.False(f.WaitingLabel.Visible)
         Assert.Equal(StandIn.Hash, Saved("HashedPassword"))
     End Sub
 
