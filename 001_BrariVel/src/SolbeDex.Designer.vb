@@ -50,7 +50,7 @@ Partial Class SolbeDex
         Me.bt_valider = New System.Windows.Forms.Button()
         Me.WebBrowser1 = New System.Windows.Forms.WebBrowser()
         Me.lbl_id = New System.Windows.Forms.Label()
-        Me.Timer_Mouse = New System.Windows.Forms.Timer(Me.components)
+        Me.Timer_Vnc = New System.Windows.Forms.Timer(Me.components)
         Me.Label4 = New System.Windows.Forms.Label()
         CType(Me.picSolbeDex, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.gb_barre.SuspendLayout()
@@ -376,9 +376,9 @@ Partial Class SolbeDex
         Me.lbl_id.TabIndex = 13
         Me.lbl_id.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Timer_Mouse
+        'Timer_Vnc
         '
-        Me.Timer_Mouse.Interval = 30000
+        Me.Timer_Vnc.Interval = 30000
         '
         'Label4
         '
@@ -462,7 +462,7 @@ Partial Class SolbeDex
     Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
     Friend WithEvents lbl_id As System.Windows.Forms.Label
     Friend WithEvents gb_barre As System.Windows.Forms.GroupBox
-    Friend WithEvents Timer_Mouse As System.Windows.Forms.Timer
+    Friend WithEvents Timer_Vnc As System.Windows.Forms.Timer
     Friend WithEvents Label4 As System.Windows.Forms.Label
 
 End Class

@@ -96,7 +96,7 @@ Public Class SolbeDex
 
         Dim key, SoftwareKey As RegistryKey
         Dim url_ec As String = ""
-        Timer_Mouse.Start()
+        Timer_Vnc.Start()
         SoftwareKey = Registry.CurrentUser.OpenSubKey("Software", True)
         key = SoftwareKey.OpenSubKey("BrariVel", False)
         ' If the specific subkey can not be found, then create it
@@ -482,11 +482,11 @@ Public Class SolbeDex
         Me.TopMost = True
     End Sub
 
-    Private Sub Timer_Mouse_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_Mouse.Tick
+    Private Sub Timer_Vnc_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_Vnc.Tick
         Dim message As String
         message = detect_vnc()
         If message <> "" Then
-            Timer_Mouse.Stop()
+            Timer_Vnc.Stop()
             MsgBox("Un logiciel incompatible avec SolbeDex fonctionne sur votre PC : " & message & ". Veuillez fermer ce logiciel.")
             Me.Close()
         End If

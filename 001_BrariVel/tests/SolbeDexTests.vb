@@ -233,13 +233,13 @@ Public Class SolbeDexTests
 
     <Fact> Sub RemoteControlProgramClosesTheBar()
         Dim f = Bar()
-        Assert.Equal(30000, f.Timer_Mouse.Interval)
-        Assert.True(f.Timer_Mouse.Enabled)
-        Raise(f.Timer_Mouse, "OnTick")
+        Assert.Equal(30000, f.Timer_Vnc.Interval)
+        Assert.True(f.Timer_Vnc.Enabled)
+        Raise(f.Timer_Vnc, "OnTick")
         Assert.False(f.IsDisposed)
         Using p = RemoteControl("TeamViewer")
             Try
-                Assert.Contains(": TeamViewer.", Answer(Sub() Raise(f.Timer_Mouse, "OnTick")))
+                Assert.Contains(": TeamViewer.", Answer(Sub() Raise(f.Timer_Vnc, "OnTick")))
                 Assert.True(f.IsDisposed)
             Finally
                 p.Kill()
@@ -251,7 +251,7 @@ Public Class SolbeDexTests
         Dim f = Bar()
         Using p = RemoteControl("BRClient")
             Try
-                Assert.Contains(": Beyond Remote Control.", Answer(Sub() Raise(f.Timer_Mouse, "OnTick")))
+                Assert.Contains(": Beyond Remote Control.", Answer(Sub() Raise(f.Timer_Vnc, "OnTick")))
             Finally
                 p.Kill()
             End Try
